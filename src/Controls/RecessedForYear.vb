@@ -19,6 +19,8 @@ Public Class RecessedForYear
         Me.ChartControl.GridStyle.AxisXStyle.Caption = False
         Me.txtYear.Value = Today().Year
         Me.txtYear.ValueOnError = Today().Year
+        ' With no series yet, Elimina starts disabled.
+        cmbSeries_Fill()
 
 
     End Sub
@@ -41,13 +43,10 @@ Public Class RecessedForYear
 
             Dim hash As New Hashtable
             Dim DocumentDate As Date
-            Dim totalMonth As Integer
             For Each row As ContabilityDocumentRow In documents.Rows
                 DocumentDate = row.DocumentDate
-                ' A month not yet in the table returns Nothing, which reads as 0 here, so the
-                ' first row of each month takes the Add branch.
-                totalMonth = hash.Item(DocumentDate.Month)
-                If totalMonth = 0 Then
+                ' The first row of each month takes the Add branch.
+                If Not hash.ContainsKey(DocumentDate.Month) Then
                     Select Case row.IdFlow
                         Case 1
                             hash.Add(DocumentDate.Month, row.InTotalIva)
@@ -72,8 +71,7 @@ Public Class RecessedForYear
             Dim ii As Integer
             ' Months with no documents get a 0 entry, so the line always has twelve points.
             For ii = 1 To 12
-                totalMonth = hash.Item(ii)
-                If totalMonth = 0 Then hash.Add(ii, 0)
+                If Not hash.ContainsKey(ii) Then hash.Add(ii, 0)
             Next
 
 
