@@ -79,7 +79,11 @@ Public Class RecessedForYear
 
             Dim Chiave As Object
             Dim point As Point
-            For Each Chiave In hash.Keys
+            ' A Hashtable keeps no key order, so the months are sorted to reach the series from
+            ' January to December.
+            Dim keys As New ArrayList(hash.Keys)
+            keys.Sort()
+            For Each Chiave In keys
                 point = series.GetNewPoint
                 point.X = Chiave
                 point.Y = hash.Item(Chiave)

@@ -129,9 +129,11 @@ Public Class RecessedTotal
                 ChartControl.BeginUpDate()
 
                 ' Inizializza la collection di punti
-                For Each objKey As Object In objHash.Keys
-                    ' A Hashtable keeps no key order, so the years can reach the series out of
-                    ' chronological order.
+                ' A Hashtable keeps no key order, so the years are sorted to reach the series in
+                ' chronological order.
+                Dim objKeys As New System.Collections.ArrayList(objHash.Keys)
+                objKeys.Sort()
+                For Each objKey As Object In objKeys
                     objPoint = objSerie.GetNewPoint()
                     ' Inizializza il punto
                     objPoint.X = objKey

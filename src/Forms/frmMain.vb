@@ -17,7 +17,10 @@ Public Class frmMain
 
     Private Sub cmbStatistic_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbStatistic.SelectedIndexChanged
         Try
-            ' Resetta il data entry
+            ' Resetta il data entry; the removed view is disposed, with its window handles.
+            Do While pnlControl.Controls.Count > 0
+                pnlControl.Controls(0).Dispose()
+            Loop
             pnlControl.Controls.Clear()
 
             ' Indexes follow the item order of cmbStatistic: 0 is per year, 1 is total trend. The

@@ -26,16 +26,17 @@ Public Class FrmMainTests
             view.txtYear.Text = "2025"
             Assert.Empty(Answering(DialogResult.OK, AddressOf view.btnAdd.PerformClick))
 
-            ' March holds an expense and a document of another flow; July balances to 0 before its
-            ' last document; 1 January and 31 December are inside the year.
+            ' The months run from January to December. March holds an expense and a document of
+            ' another flow; July balances to 0 before its last document; 1 January and 31 December
+            ' are inside the year.
             Dim serie As xPlanToolkit.Common.Controls.Chart.PointCollection = Assert.Single(view.ChartControl.Series)
             Assert.Equal("2025", serie.Name)
             Assert.Equal(colour, serie.Color)
             Assert.NotEqual(colour, view.TrendColor.Value)
-            Dim months As Dictionary(Of Integer, Double) = serie.ToDictionary(Function(point) CInt(point.X), Function(point) point.Y)
-            Assert.Equal({169.5, 0, -100, 0, 0, 0, 40, 0, 0, 0, 0, 10}, Enumerable.Range(1, 12).Select(Function(month) months(month)))
-            Assert.Equal("gen", serie.Single(Function(point) CInt(point.X) = 1).Caption)
-            Assert.Equal("dic", serie.Single(Function(point) CInt(point.X) = 12).Caption)
+            Assert.Equal(Enumerable.Range(1, 12), serie.Select(Function(point) CInt(point.X)))
+            Assert.Equal({169.5, 0, -100, 0, 0, 0, 40, 0, 0, 0, 0, 10}, serie.Select(Function(point) point.Y))
+            Assert.Equal("gen", serie.First().Caption)
+            Assert.Equal("dic", serie.Last().Caption)
 
             ' An empty year charts the current year, which has no documents.
             view.txtYear.Text = ""
@@ -75,10 +76,11 @@ Public Class FrmMainTests
             Dim view As Controls.RecessedTotal = CType(main.pnlControl.Controls(0), Controls.RecessedTotal)
 
             Assert.Equal({"Elaborazione statistica..."}, Answering(DialogResult.Yes, AddressOf view.btnDone.PerformClick))
-            ' 2023 holds only a document of another flow, so it has no bar.
+            ' The years run in order; 2023 holds only a document of another flow, so it has no bar.
             Dim serie As xPlanToolkit.Common.Controls.Chart.PointCollection = Assert.Single(view.ChartControl.Series)
             Assert.Equal("Andamento totale", serie.Name)
-            Assert.Equal(New Dictionary(Of String, Double) From {{"2024", 200}, {"2025", 119.5}}, serie.ToDictionary(Function(point) point.Caption, Function(point) point.Y))
+            Assert.Equal({"2024", "2025"}, serie.Select(Function(point) point.Caption))
+            Assert.Equal({200, 119.5}, serie.Select(Function(point) point.Y))
             Assert.Equal(3, view.prgList.Items.Items.Count)
             Assert.All(view.prgList.Items.Items, Sub(item) Assert.Equal(xPlanToolkit.Windows.Form.PregressList.ProgressListItem.ItemStatus.Completed, item.Status))
             Assert.True(view.btnDone.Enabled)
