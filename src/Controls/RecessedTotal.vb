@@ -75,7 +75,7 @@ Public Class RecessedTotal
                 objItem = Me.prgList.Items.Items(0)
                 objItem.Status = PregressList.ProgressListItem.ItemStatus.Running : objItem.Value = 50
                 Dim objSearchFilter As New DataPLAN_SDK.Rules.Common.Contability.SearchFilter
-                objSearchFilter.IdFlow = CStr(0)
+                objSearchFilter.IdFlow = 0
                 Dim dtDocument As DataPLAN_SDK.Data.Common.ContabilityDocumentDataTable = ContabilityLibrary.Rules.Document.ContabilityDocumentGetList(objSearchFilter)
                 objItem.Value = 100 : objItem.Status = PregressList.ProgressListItem.ItemStatus.Completed
 
@@ -137,9 +137,9 @@ Public Class RecessedTotal
                     objPoint = objSerie.GetNewPoint()
                     ' Inizializza il punto
                     objPoint.X = objKey
-                    objPoint.Y = CType(objHash(objKey), Double)
+                    objPoint.Y = objHash(objKey)
                     ' The year key also labels the point.
-                    objPoint.Caption = CType(objKey, String)
+                    objPoint.Caption = objKey
                     objSerie.AddPoint(objPoint)
                     objItem.Value += 1
                 Next
