@@ -68,10 +68,10 @@ Public Class RecessedForYear
             Dim series As PointCollection = ChartControl.Series.AddSerie(txtYear.Value)
             series.Color = TrendColor.Value
 
-            Dim ii As Integer
+            Dim month As Integer
             ' Months with no documents get a 0 entry, so the line always has twelve points.
-            For ii = 1 To 12
-                If Not hash.ContainsKey(ii) Then hash.Add(ii, 0)
+            For month = 1 To 12
+                If Not hash.ContainsKey(month) Then hash.Add(month, 0)
             Next
 
 
@@ -117,8 +117,8 @@ Public Class RecessedForYear
         Try
             cmbSeries.Items.Clear()
 
-            For Each point As PointCollection In ChartControl.Series
-                cmbSeries.Items.Add(point.Name)
+            For Each series As PointCollection In ChartControl.Series
+                cmbSeries.Items.Add(series.Name)
             Next
             If ChartControl.Series.Count > 0 Then
                 cmbSeries.SelectedIndex = 0
